@@ -17,16 +17,8 @@ Public Class FrmWindowSettingsTests
         End Using
     End Function
 
-    Private Shared Function Numbers(bounds As Rectangle) As String
-        Return $"{bounds.X} {bounds.Y} {bounds.Width} {bounds.Height}"
-    End Function
-
     Private Shared Function Captured(dialog As FrmWindowSettings) As String
         Return $"{dialog.WindowX} {dialog.WindowY} {dialog.WindowWidth} {dialog.WindowHeight}"
-    End Function
-
-    Private Shared Function Boxes(dialog As FrmWindowSettings) As String
-        Return String.Join(" ", BoxNames.Select(Function(name) dialog.Controls(name).Text))
     End Function
 
     Private Shared Sub Click(dialog As FrmWindowSettings, buttonName As String)
@@ -36,34 +28,36 @@ Public Class FrmWindowSettingsTests
     <Fact>
     Public Sub OpeningShowsTitleAndOwnBoundsInReadOnlyBoxes()
         Using dialog As New FrmWindowSettings()
-            Dim title = "", readOnlyBoxes = 0, boxesShown = "", bounds = ""
-            ShowDialogWith(dialog, Sub()
-                                       title = dialog.Text
-                                       readOnlyBoxes = BoxNames.Count(Function(name) DirectCast(dialog.Controls(name), TextBox).ReadOnly)
-                                       boxesShown = Boxes(dialog)
-                                       bounds = Numbers(dialog.Bounds)
-                                       Click(dialog, "Btn_CancelSettings")
-                                   End Sub)
+            Dim title = "", readOnlyBoxes = 0, boxes = "", bounds = ""
+            ShowDialogWith(dialog,
+                Sub()
+                    title = dialog.Text
+                    readOnlyBoxes = BoxNames.Count(Function(name) DirectCast(dialog.Controls(name), TextBox).ReadOnly)
+                    boxes = String.Join(" ", BoxNames.Select(Function(name) dialog.Controls(name).Text))
+                    bounds = $"{dialog.Left} {dialog.Top} {dialog.Width} {dialog.Height}"
+                    Click(dialog, "Btn_CancelSettings")
+                End Sub)
             Assert.Equal("Set Application Location and Size", title)
             Assert.Equal(4, readOnlyBoxes)
-            Assert.Equal(bounds, boxesShown)
+            Assert.Equal(bounds, boxes)
         End Using
     End Sub
 
     <Fact>
     Public Sub MovingAndSizingReportNewBounds()
         Using dialog As New FrmWindowSettings()
-            Dim reported = "", boxesShown = "", captures = ""
+            Dim reported = "", boxes = "", captures = ""
             AddHandler dialog.SettingsFormBoundsChanged, Sub(x, y, width, height) reported = $"{x} {y} {width} {height}"
-            ShowDialogWith(dialog, Sub()
-                                       dialog.Location = New Point(120, 90)
-                                       dialog.Size = New Size(640, 420)
-                                       boxesShown = Boxes(dialog)
-                                       captures = Captured(dialog)
-                                       Click(dialog, "Btn_CancelSettings")
-                                   End Sub)
+            ShowDialogWith(dialog,
+                Sub()
+                    dialog.Location = New Point(120, 90)
+                    dialog.Size = New Size(640, 420)
+                    boxes = String.Join(" ", BoxNames.Select(Function(name) dialog.Controls(name).Text))
+                    captures = Captured(dialog)
+                    Click(dialog, "Btn_CancelSettings")
+                End Sub)
             Assert.Equal("120 90 640 420", captures)
-            Assert.Equal(captures, boxesShown)
+            Assert.Equal(captures, boxes)
             Assert.Equal(captures, reported)
         End Using
     End Sub
@@ -71,15 +65,14 @@ Public Class FrmWindowSettingsTests
     <Fact>
     Public Sub SaveClosesWithOkAndBoundsAtThatMoment()
         Using dialog As New FrmWindowSettings()
-            Dim bounds = ""
-            Dim result = ShowDialogWith(dialog, Sub()
-                                                    dialog.Location = New Point(60, 70)
-                                                    bounds = Numbers(dialog.Bounds)
-                                                    Click(dialog, "Btn_SaveSettings")
-                                                End Sub)
+            Dim result = ShowDialogWith(dialog,
+                Sub()
+                    dialog.Location = New Point(60, 70)
+                    Click(dialog, "Btn_SaveSettings")
+                End Sub)
             Assert.Equal(DialogResult.OK, result)
             Assert.False(dialog.Visible)
-            Assert.Equal(bounds, Captured(dialog))
+            Assert.Equal($"60 70 {dialog.Width} {dialog.Height}", Captured(dialog))
         End Using
     End Sub
 
@@ -88,10 +81,11 @@ Public Class FrmWindowSettingsTests
         Using dialog As New FrmWindowSettings()
             Dim reported = ""
             AddHandler dialog.SettingsFormBoundsChanged, Sub(x, y, width, height) reported = $"{x} {y} {width} {height}"
-            Dim result = ShowDialogWith(dialog, Sub()
-                                                    dialog.Location = New Point(30, 40)
-                                                    Click(dialog, "Btn_CancelSettings")
-                                                End Sub)
+            Dim result = ShowDialogWith(dialog,
+                Sub()
+                    dialog.Location = New Point(30, 40)
+                    Click(dialog, "Btn_CancelSettings")
+                End Sub)
             Assert.Equal(DialogResult.Cancel, result)
             Assert.False(dialog.Visible)
             Assert.Equal($"30 40 {dialog.Width} {dialog.Height}", reported)
